@@ -1,0 +1,4 @@
+Public Class Licencefrm
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Public Class Recordsfrm
+    Inherits System.Windows.Forms.Form
+
+End Class

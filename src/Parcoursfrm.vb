@@ -255,6 +255,7 @@ Public Class Parcoursfrm
     ''' </summary>
     Private Sub PictureBox10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox10.Click
         Dim str1 As String
+        Dim idMax As Long
         strField1 = ""
         strField2 = ""
         nbParcours = 0
@@ -300,6 +301,7 @@ Public Class Parcoursfrm
                         If tabData2(1) = strField1 Then
                             bool1 = True
                         End If
+                        If CLng(tabData2(0)) > idMax Then idMax = CLng(tabData2(0))
                     Next cpt
 
                     streamReader1.Close()
@@ -317,9 +319,9 @@ Public Class Parcoursfrm
                         ' line break.
                         str1 = str1 & streamReader1.ReadToEnd
 
-                        ' The new id is count + 1. CInt stores the distance as a whole number,
-                        ' rounding to even ("12.5" gives 12).
-                        str1 = str1 & CStr(nbParcours + 1) + ":" + strField1 + ":" + CStr(CInt(strField2)) + ": : :" + vbCrLf
+                        ' The new id is the highest id + 1, so it is one no course has. CInt stores
+                        ' the distance as a whole number, rounding to even ("12.5" gives 12).
+                        str1 = str1 & CStr(idMax + 1) + ":" + strField1 + ":" + CStr(CInt(strField2)) + ": : :" + vbCrLf
                         streamReader1.Close()
 
                         streamWriter1 = New System.IO.StreamWriter("/Program Files/PocketRun/parc.dat")

@@ -87,8 +87,8 @@ Public Class Optionsfrm
     End Sub
 
     Private Sub ComboBox1_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedValueChanged
-        ' appl.opt must exist here; the reader throws if it is missing.
-        streamReader1 = New IO.StreamReader(AppPath & "appl.opt")
+        ' A missing appl.opt (after restore defaults) is opened empty, so line 2 is written back blank.
+        streamReader1 = New IO.StreamReader(IO.File.Open(AppPath & "appl.opt", IO.FileMode.OpenOrCreate))
         Dim str As String
         str = streamReader1.ReadLine()
         str = streamReader1.ReadLine()

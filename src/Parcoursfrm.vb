@@ -186,11 +186,11 @@ Public Class Parcoursfrm
             PictureBox10.Visible = False
             PictureBox10.Enabled = False
             PictureBox11.Visible = False
-            PictureBox11.Visible = False
+            PictureBox11.Enabled = False
             PictureBox12.Enabled = False
             PictureBox12.Visible = False
             PictureBox13.Enabled = False
-            PictureBox13.Enabled = False
+            PictureBox13.Visible = False
             PictureBox5.Visible = True
             PictureBox5.Enabled = True
             PictureBox14.Visible = True
@@ -233,6 +233,7 @@ Public Class Parcoursfrm
             Next
             streamReader1.Close()
         Catch err As Exception
+            streamReader1.Close()
             MsgBox(err.Message, MsgBoxStyle.Exclamation)
             Exit Sub
         End Try
@@ -376,9 +377,10 @@ Public Class Parcoursfrm
                     MySelectParcours = New SelectParcoursfrm
                 End If
                 ' parcours keeps the displayed text; the id is found by matching both name and
-                ' distance and is stored in idParcours for the opened screen.
+                ' distance and is stored in idParcours for the opened screen. The text is split at
+                ' its last " - ", since a name may hold one.
                 parcours = CStr(ListBox1.SelectedItem)
-                tabData1 = Split(parcours, " - ")
+                tabData1 = New String() {parcours.Substring(0, parcours.LastIndexOf(" - ")), parcours.Substring(parcours.LastIndexOf(" - ") + 3)}
                 streamReader1 = New System.IO.StreamReader("/Program Files/PocketRun/parc.dat")
 
                 Dim str1 As String
@@ -431,7 +433,7 @@ Public Class Parcoursfrm
                 End If
             Else
                 strField1 = ListBox1.SelectedItem
-                tabData1 = Split(strField1, " - ")
+                tabData1 = New String() {strField1.Substring(0, strField1.LastIndexOf(" - ")), strField1.Substring(strField1.LastIndexOf(" - ") + 3)}
 
                 MyEncoding = New Encodingfrm
                 ' The dialog is preloaded with the current name and distance split from the list
@@ -439,7 +441,7 @@ Public Class Parcoursfrm
                 MyEncoding.ModifValue(tabData1(0), tabData1(1), True)
                 MyEncoding.ShowDialog()
 
-                If strField1 = "" Or strField2 = "" Then
+                If strField1 = "" Or strField2 = "" Or Not IsNumeric(strField2) Then
                     If language = 1 Then
                         MsgBox("Problème avec les données introduites.")
                     Else
@@ -575,7 +577,7 @@ Public Class Parcoursfrm
                 End If
                 If MsgBox(str1, MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
                     strField1 = ListBox1.SelectedItem
-                    tabData1 = Split(strField1, " - ")
+                    tabData1 = New String() {strField1.Substring(0, strField1.LastIndexOf(" - ")), strField1.Substring(strField1.LastIndexOf(" - ") + 3)}
              
 
                     nbParcours = 0
@@ -591,9 +593,10 @@ Public Class Parcoursfrm
 
                         nbParcours = CInt(str1)
 
-                        ' The count drops by one before any record is read. Add and edit refuse
-                        ' duplicate names, so one record is expected to match.
-                        streamWriter1.WriteLine(nbParcours - 1)
+                        ' The count is copied here and lowered in the copy back only when a
+                        ' record matched. Add and edit refuse duplicate names, so at most one does.
+                        streamWriter1.WriteLine(nbParcours)
+                        bool1 = False
 
 
                         For cpt = 1 To nbParcours
@@ -606,6 +609,7 @@ Public Class Parcoursfrm
                             Else
                                 'recupere l'Id du fichier
                                 idPar = CInt(tabData2(0))
+                                bool1 = True
                             End If
                         Next cpt
                         streamReader1.Close()
@@ -615,13 +619,14 @@ Public Class Parcoursfrm
                         streamReader1 = New System.IO.StreamReader("/Program Files/PocketRun/appl.tmp")
                         str1 = streamReader1.ReadLine
 
-                        ' The copy back uses the count written to the temporary file, so it copies
-                        ' exactly the surviving records.
+                        ' The copy back uses the count written to the temporary file, less the
+                        ' record removed, so it copies exactly the surviving records.
                         nbParcours = CInt(str1)
+                        If bool1 Then nbParcours = nbParcours - 1
 
                         File.Delete("/Program Files/PocketRun/parc.dat")
                         streamWriter1 = File.CreateText("/Program Files/PocketRun/parc.dat")
-                        streamWriter1.WriteLine(str1)
+                        streamWriter1.WriteLine(nbParcours)
                         For cpt = 1 To nbParcours
                             str1 = streamReader1.ReadLine
                             streamWriter1.WriteLine(str1)
@@ -674,12 +679,16 @@ Public Class Parcoursfrm
                         streamWriter1 = File.CreateText("/Program Files/PocketRun/appl.tmp")
                         streamWriter1.WriteLine("")
                         streamWriter1.Close()
-                        ' The list reloads only when both files were rewritten without error;
-                        ' otherwise the message is shown and the handler leaves.
+                        ' The list reloads here and, after an error, in the Catch as well, since
+                        ' parc.dat may already be rewritten by then.
                         Call Parcoursfrm_Reload()
                         parcourSelected = False
                     Catch err As Exception
+                        streamReader1.Close()
+                        If Not streamWriter1 Is Nothing Then streamWriter1.Close()
                         MsgBox(err.Message, MsgBoxStyle.Exclamation)
+                        Call Parcoursfrm_Reload()
+                        parcourSelected = False
                         Exit Sub
 
                     End Try

@@ -56,4 +56,15 @@ Public Class ChronoOptionsTests
         Assert.Equal("1" & vbLf, Lire("appl.opt"))
     End Sub
 
+    <Fact>
+    Public Sub ApresRetablirLaLangueChoisieEstEnregistree()
+        Demarrer("appl.opt", "1" & vbLf, "parc.dat", "0" & vbLf, "tims.dat", "").Button3.PerformClick()
+        MyOptions.Button2.PerformClick()
+
+        MyOptions.ComboBox1.SelectedItem = "English"
+
+        Assert.Equal("2" & vbLf & vbLf, Lire("appl.opt"))
+        Assert.Equal("Runs", Redemarrer().Button1.Text)
+    End Sub
+
 End Class

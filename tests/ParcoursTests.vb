@@ -68,14 +68,46 @@ Public Class ParcoursTests
     End Sub
 
     <Fact>
-    Public Sub ModifierRefuseLeNomDUnAutreParcours()
+    Public Sub ModifierRefuseUneDistanceNonNumeriqueEtLeNomDUnAutreParcours()
         Dim ecran As Parcoursfrm = Ouvrir()
+        Saisies.Enqueue(New String() {"Parc", "loin"})
         Saisies.Enqueue(New String() {"Lac", "1200"})
 
         Choisir(ecran, "Parc - 1200", ecran.PictureBox12)
+        Choisir(ecran, "Parc - 1200", ecran.PictureBox12)
 
         Assert.Equal(Parcs, Lire("parc.dat"))
-        Assert.Equal(New String() {"Veuillez entrer un autre nom de parcours car celui que vous venez d'introduire existe déjà."}, Messages)
+        Assert.Equal(New String() {"Problème avec les données introduites.",
+                                   "Veuillez entrer un autre nom de parcours car celui que vous venez d'introduire existe déjà."}, Messages)
+    End Sub
+
+    <Fact>
+    Public Sub UnNomQuiContientLeSeparateurSOuvreSeModifieEtSeSupprime()
+        Dim ecran As Parcoursfrm = OuvrirParcours("appl.opt", "1" & vbLf, "parc.dat", "2" & vbLf & "1:Lac:5000: : :" & vbLf & "2:Tour - Lac:3000: : :" & vbLf, "tims.dat", "1:100" & vbLf)
+        Choisir(ecran, "Lac - 5000", ecran.PictureBox11)
+        MySelectParcours.Button3.PerformClick()
+        Choisir(ecran, "Tour - Lac - 3000", ecran.PictureBox11)
+        MySelectParcours.Button1.PerformClick()
+        MySelectParcours.Button1.PerformClick()
+        Assert.Equal("1:100" & vbLf & "2:0" & vbLf, Lire("tims.dat"))
+
+        Saisies.Enqueue(New String() {"Tour - Lac", "3200"})
+        Choisir(ecran, "Tour - Lac - 3000", ecran.PictureBox12)
+        Assert.Equal("2" & vbLf & "1:Lac:5000: : :" & vbLf & "2:Tour - Lac:3200: : :" & vbLf, Lire("parc.dat"))
+
+        Choisir(ecran, "Tour - Lac - 3200", ecran.PictureBox13)
+        Assert.Equal("1" & vbLf & "1:Lac:5000: : :" & vbLf, Lire("parc.dat"))
+        Assert.Equal("1:100" & vbLf, Lire("tims.dat"))
+    End Sub
+
+    <Fact>
+    Public Sub SupprimerUnParcoursDejaAbsentDuFichierGardeLesAutres()
+        Dim ecran As Parcoursfrm = Ouvrir()
+        IO.File.WriteAllText(AppPath & "parc.dat", "2" & vbLf & "2:Bois:3000:10:20:" & vbLf & "3:Parc:1200: : :" & vbLf)
+
+        Choisir(ecran, "Lac - 5000", ecran.PictureBox13)
+
+        Assert.Equal("2" & vbLf & "2:Bois:3000:10:20:" & vbLf & "3:Parc:1200: : :" & vbLf, Lire("parc.dat"))
     End Sub
 
     <Fact>

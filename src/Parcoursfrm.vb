@@ -240,6 +240,14 @@ Public Class Parcoursfrm
 
     End Sub
 
+    ''' <summary>
+    ''' Splits a list line "name - distance" at its last " - ", since a name may hold one.
+    ''' </summary>
+    Private Function NomEtDistance(ByVal ligne As String) As String()
+        Dim i As Integer = ligne.LastIndexOf(" - ")
+        Return New String() {ligne.Substring(0, i), ligne.Substring(i + 3)}
+    End Function
+
     Private Sub PictureBox4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox4.Click
         ' Hides rather than closes, so this form instance and its list stay in memory for the next
         ' time it is shown.
@@ -377,10 +385,9 @@ Public Class Parcoursfrm
                     MySelectParcours = New SelectParcoursfrm
                 End If
                 ' parcours keeps the displayed text; the id is found by matching both name and
-                ' distance and is stored in idParcours for the opened screen. The text is split at
-                ' its last " - ", since a name may hold one.
+                ' distance and is stored in idParcours for the opened screen.
                 parcours = CStr(ListBox1.SelectedItem)
-                tabData1 = New String() {parcours.Substring(0, parcours.LastIndexOf(" - ")), parcours.Substring(parcours.LastIndexOf(" - ") + 3)}
+                tabData1 = NomEtDistance(parcours)
                 streamReader1 = New System.IO.StreamReader("/Program Files/PocketRun/parc.dat")
 
                 Dim str1 As String
@@ -433,7 +440,7 @@ Public Class Parcoursfrm
                 End If
             Else
                 strField1 = ListBox1.SelectedItem
-                tabData1 = New String() {strField1.Substring(0, strField1.LastIndexOf(" - ")), strField1.Substring(strField1.LastIndexOf(" - ") + 3)}
+                tabData1 = NomEtDistance(strField1)
 
                 MyEncoding = New Encodingfrm
                 ' The dialog is preloaded with the current name and distance split from the list
@@ -577,7 +584,7 @@ Public Class Parcoursfrm
                 End If
                 If MsgBox(str1, MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
                     strField1 = ListBox1.SelectedItem
-                    tabData1 = New String() {strField1.Substring(0, strField1.LastIndexOf(" - ")), strField1.Substring(strField1.LastIndexOf(" - ") + 3)}
+                    tabData1 = NomEtDistance(strField1)
              
 
                     nbParcours = 0

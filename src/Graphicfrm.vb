@@ -69,7 +69,7 @@ Public Class Graphicfrm
         Label3.Left = ((ecranLongueur - Chart1.Width) / 2)
 
         ' lecture du fichier contenant les options de l'application
-        streamReader1 = New IO.StreamReader("/Program Files/PocketRun/appl.opt")
+        streamReader1 = New IO.StreamReader(AppPath & "appl.opt")
         ' The first line of the options file gives the language: 1 French, 2 English. Any other
         ' value leaves the designer texts "Label1" to "Label3".
         language = CInt(streamReader1.ReadLine())
@@ -93,7 +93,7 @@ Public Class Graphicfrm
 
         Dim indice As Integer = 0
         ' Récupère toutes les valeurs dans le fichier correspondant à l'id du parcours entré
-        streamReader1 = New IO.StreamReader("/Program Files/PocketRun/tims.dat")
+        streamReader1 = New IO.StreamReader(AppPath & "tims.dat")
         Dim ligne = streamReader1.ReadLine
         Chart1.ClearAll()
         Dim serie1 As PPCC.Series = New PPCC.Series("Cereal 1", Color.FromArgb(56, 167, 239), PPCC.ChartType.BarChart)

@@ -216,7 +216,7 @@ Public Class Parcoursfrm
         nbParcours = 0
 
         Try
-            streamReader1 = New System.IO.StreamReader("/Program Files/PocketRun/parc.dat")
+            streamReader1 = New System.IO.StreamReader(AppPath & "parc.dat")
             Dim str1 As String
 
             str1 = streamReader1.ReadLine
@@ -269,7 +269,7 @@ Public Class Parcoursfrm
         strField2 = ""
         nbParcours = 0
 
-        streamReader1 = File.OpenText("/Program Files/PocketRun/parc.dat")
+        streamReader1 = File.OpenText(AppPath & "parc.dat")
         str1 = streamReader1.ReadLine
         streamReader1.Close()
 
@@ -296,7 +296,7 @@ Public Class Parcoursfrm
                 If IsNumeric(strField2) = True Then
                     nbParcours = 0
 
-                    streamReader1 = New System.IO.StreamReader("/Program Files/PocketRun/parc.dat")
+                    streamReader1 = New System.IO.StreamReader(AppPath & "parc.dat")
 
                     str1 = streamReader1.ReadLine
                     nbParcours = CInt(str1)
@@ -317,7 +317,7 @@ Public Class Parcoursfrm
 
                     If bool1 = False Then
 
-                        streamReader1 = New System.IO.StreamReader("/Program Files/PocketRun/parc.dat")
+                        streamReader1 = New System.IO.StreamReader(AppPath & "parc.dat")
                         str1 = streamReader1.ReadLine
 
                         ' The whole file is rebuilt in memory: new count, then the old records
@@ -333,7 +333,7 @@ Public Class Parcoursfrm
                         str1 = str1 & CStr(idMax + 1) + ":" + strField1 + ":" + CStr(CInt(strField2)) + ": : :" + vbCrLf
                         streamReader1.Close()
 
-                        streamWriter1 = New System.IO.StreamWriter("/Program Files/PocketRun/parc.dat")
+                        streamWriter1 = New System.IO.StreamWriter(AppPath & "parc.dat")
                         streamWriter1.Write(str1)
                         streamWriter1.Close()
                     Else
@@ -388,7 +388,7 @@ Public Class Parcoursfrm
                 ' distance and is stored in idParcours for the opened screen.
                 parcours = CStr(ListBox1.SelectedItem)
                 tabData1 = NomEtDistance(parcours)
-                streamReader1 = New System.IO.StreamReader("/Program Files/PocketRun/parc.dat")
+                streamReader1 = New System.IO.StreamReader(AppPath & "parc.dat")
 
                 Dim str1 As String
 
@@ -460,7 +460,7 @@ Public Class Parcoursfrm
                     nbParcours = 0
 
                     'enregistre l'Id du parcours courant
-                    streamReader1 = New System.IO.StreamReader("/Program Files/PocketRun/parc.dat")
+                    streamReader1 = New System.IO.StreamReader(AppPath & "parc.dat")
                     str1 = streamReader1.ReadLine
                     nbParcours = CInt(str1)
                     For cpt = 1 To nbParcours
@@ -472,7 +472,7 @@ Public Class Parcoursfrm
                     Next cpt
                     streamReader1.Close()
 
-                    streamReader1 = New System.IO.StreamReader("/Program Files/PocketRun/parc.dat")
+                    streamReader1 = New System.IO.StreamReader(AppPath & "parc.dat")
 
 
                     str1 = streamReader1.ReadLine
@@ -492,8 +492,8 @@ Public Class Parcoursfrm
 
                     If bool1 = False Then
 
-                        streamWriter1 = New System.IO.StreamWriter("/Program Files/PocketRun/appl.tmp")
-                        streamReader1 = New System.IO.StreamReader("/Program Files/PocketRun/parc.dat")
+                        streamWriter1 = New System.IO.StreamWriter(AppPath & "appl.tmp")
+                        streamReader1 = New System.IO.StreamReader(AppPath & "parc.dat")
                         str1 = streamReader1.ReadLine
 
                         ' The count line is copied unchanged because editing keeps the number of
@@ -517,10 +517,10 @@ Public Class Parcoursfrm
                         streamWriter1.Close()
 
                         'copie le fichier appl.tmp dans parc.dat
-                        File.Delete("/Program Files/PocketRun/parc.dat")
+                        File.Delete(AppPath & "parc.dat")
 
-                        streamReader1 = New System.IO.StreamReader("/Program Files/PocketRun/appl.tmp")
-                        streamWriter1 = File.CreateText("/Program Files/PocketRun/parc.dat")
+                        streamReader1 = New System.IO.StreamReader(AppPath & "appl.tmp")
+                        streamWriter1 = File.CreateText(AppPath & "parc.dat")
                         str1 = streamReader1.ReadLine
 
                         streamWriter1.WriteLine(str1)
@@ -535,8 +535,8 @@ Public Class Parcoursfrm
                         streamReader1.Close()
                         streamWriter1.Close()
                         ' Once copied back, appl.tmp is recreated holding a single empty line.
-                        File.Delete("/Program Files/PocketRun/appl.tmp")
-                        streamWriter1 = File.CreateText("/Program Files/PocketRun/appl.tmp")
+                        File.Delete(AppPath & "appl.tmp")
+                        streamWriter1 = File.CreateText(AppPath & "appl.tmp")
                         streamWriter1.WriteLine("")
                         streamWriter1.Close()
                         Call Parcoursfrm_Reload()
@@ -590,9 +590,9 @@ Public Class Parcoursfrm
                     nbParcours = 0
 
                     Try
-                        streamReader1 = New System.IO.StreamReader("/Program Files/PocketRun/parc.dat")
+                        streamReader1 = New System.IO.StreamReader(AppPath & "parc.dat")
 
-                        streamWriter1 = New System.IO.StreamWriter("/Program Files/PocketRun/appl.tmp")
+                        streamWriter1 = New System.IO.StreamWriter(AppPath & "appl.tmp")
 
 
                         str1 = streamReader1.ReadLine
@@ -623,7 +623,7 @@ Public Class Parcoursfrm
                         streamWriter1.Close()
 
                         'copie le fichier appl.tmp dans parc.dat
-                        streamReader1 = New System.IO.StreamReader("/Program Files/PocketRun/appl.tmp")
+                        streamReader1 = New System.IO.StreamReader(AppPath & "appl.tmp")
                         str1 = streamReader1.ReadLine
 
                         ' The copy back uses the count written to the temporary file, less the
@@ -631,8 +631,8 @@ Public Class Parcoursfrm
                         nbParcours = CInt(str1)
                         If bool1 Then nbParcours = nbParcours - 1
 
-                        File.Delete("/Program Files/PocketRun/parc.dat")
-                        streamWriter1 = File.CreateText("/Program Files/PocketRun/parc.dat")
+                        File.Delete(AppPath & "parc.dat")
+                        streamWriter1 = File.CreateText(AppPath & "parc.dat")
                         streamWriter1.WriteLine(nbParcours)
                         For cpt = 1 To nbParcours
                             str1 = streamReader1.ReadLine
@@ -642,14 +642,14 @@ Public Class Parcoursfrm
                         'ferme le fichier parc.dat
                         streamReader1.Close()
                         streamWriter1.Close()
-                        File.Delete("/Program Files/PocketRun/appl.tmp")
-                        streamWriter1 = File.CreateText("/Program Files/PocketRun/appl.tmp")
+                        File.Delete(AppPath & "appl.tmp")
+                        streamWriter1 = File.CreateText(AppPath & "appl.tmp")
                         streamWriter1.WriteLine("")
                         streamWriter1.Close()
 
                         'effacer les temps de ce parcours
-                        streamReader1 = New System.IO.StreamReader("/Program Files/PocketRun/tims.dat")
-                        streamWriter1 = New System.IO.StreamWriter("/Program Files/PocketRun/appl.tmp")
+                        streamReader1 = New System.IO.StreamReader(AppPath & "tims.dat")
+                        streamWriter1 = New System.IO.StreamWriter(AppPath & "appl.tmp")
 
                         str1 = streamReader1.ReadLine
 
@@ -667,9 +667,9 @@ Public Class Parcoursfrm
                         streamReader1.Close()
                         streamWriter1.Close()
                         'copie le fichier appl.tmp dans tims.dat
-                        streamReader1 = New System.IO.StreamReader("/Program Files/PocketRun/appl.tmp")
-                        File.Delete("/Program Files/PocketRun/tims.dat")
-                        streamWriter1 = File.CreateText("/Program Files/PocketRun/tims.dat")
+                        streamReader1 = New System.IO.StreamReader(AppPath & "appl.tmp")
+                        File.Delete(AppPath & "tims.dat")
+                        streamWriter1 = File.CreateText(AppPath & "tims.dat")
                         str1 = streamReader1.ReadLine
 
                         ' The copy back also stops at the first empty line, which is where the
@@ -682,8 +682,8 @@ Public Class Parcoursfrm
                         'ferme le fichier tims.dat
                         streamReader1.Close()
                         streamWriter1.Close()
-                        File.Delete("/Program Files/PocketRun/appl.tmp")
-                        streamWriter1 = File.CreateText("/Program Files/PocketRun/appl.tmp")
+                        File.Delete(AppPath & "appl.tmp")
+                        streamWriter1 = File.CreateText(AppPath & "appl.tmp")
                         streamWriter1.WriteLine("")
                         streamWriter1.Close()
                         ' The list reloads here and, after an error, in the Catch as well, since

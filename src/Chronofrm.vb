@@ -8,7 +8,7 @@ Public Class Chronofrm
         InitializeComponent()
     End Sub
 
-    Dim bool1 As Boolean
+    Dim arrete As Boolean
     Dim hour As Integer
     Dim minute As Integer
     Dim second As Integer
@@ -123,7 +123,7 @@ Public Class Chronofrm
         End If
 
         ' True matches the design-time state: PictureBox9 hidden and the timer stopped.
-        bool1 = True
+        arrete = True
         hour = 0
         minute = 0
         second = 0
@@ -144,17 +144,17 @@ Public Class Chronofrm
     End Sub
 
     ''' <summary>
-    ''' Start/pause toggle. bool1 True means stopped: PictureBox8 shows and Timer1 is off. False
+    ''' Start/pause toggle. arrete True means stopped: PictureBox8 shows and Timer1 is off. False
     ''' means running: PictureBox9 shows instead. Only one of the two is visible at a time.
     ''' </summary>
     Private Sub PictureBox8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox8.Click
-        If bool1 Then
-            bool1 = False
+        If arrete Then
+            arrete = False
             PictureBox8.Visible = False
             PictureBox9.Visible = True
             Timer1.Enabled = True
         Else
-            bool1 = True
+            arrete = True
             PictureBox8.Visible = True
             PictureBox9.Visible = False
             Timer1.Enabled = False
@@ -162,7 +162,7 @@ Public Class Chronofrm
     End Sub
 
     ''' <summary>
-    ''' Both toggle images route to one handler, so bool1 alone decides whether the next click
+    ''' Both toggle images route to one handler, so arrete alone decides whether the next click
     ''' starts or pauses.
     ''' </summary>
     Private Sub PictureBox9_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox9.Click
@@ -170,7 +170,7 @@ Public Class Chronofrm
     End Sub
 
     ''' <summary>
-    ''' Reset leaves Timer1 and bool1 alone, so while running the count carries on from 00:00:00 at
+    ''' Reset leaves Timer1 and arrete alone, so while running the count carries on from 00:00:00 at
     ''' the next tick.
     ''' </summary>
     Private Sub PictureBox10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox10.Click

@@ -19,7 +19,7 @@ Public Class Parcoursfrm
     ''' </summary>
     Public strField1 As String
     Public strField2 As String
-    Dim bool1 As Boolean
+    Dim trouve As Boolean
     ''' <summary>
     ''' Set by any selection change in the list and reset after each reload, so edit, delete and
     ''' open need a fresh pick after the list is rebuilt.
@@ -301,21 +301,21 @@ Public Class Parcoursfrm
                     str1 = streamReader1.ReadLine
                     nbParcours = CInt(str1)
 
-                    bool1 = False
+                    trouve = False
                     For cpt = 1 To nbParcours
                         str1 = streamReader1.ReadLine
                         tabData2 = Split(str1, ":")
                         ' Duplicates are judged on the name alone; the same name with another
                         ' distance is still refused.
                         If tabData2(1) = strField1 Then
-                            bool1 = True
+                            trouve = True
                         End If
                         If CLng(tabData2(0)) > idMax Then idMax = CLng(tabData2(0))
                     Next cpt
 
                     streamReader1.Close()
 
-                    If bool1 = False Then
+                    If trouve = False Then
 
                         streamReader1 = New System.IO.StreamReader(AppPath & "parc.dat")
                         str1 = streamReader1.ReadLine
@@ -477,20 +477,20 @@ Public Class Parcoursfrm
 
                     str1 = streamReader1.ReadLine
 
-                    bool1 = False
+                    trouve = False
                     For cpt = 1 To nbParcours
                         str1 = streamReader1.ReadLine
                         tabData2 = Split(str1, ":")
                         ' A name counts as taken only when another id uses it, so keeping the same
                         ' name while changing the distance is allowed.
                         If tabData2(1) = strField1 And tabData2(0) <> idPar Then
-                            bool1 = True
+                            trouve = True
                         End If
                     Next cpt
 
                     streamReader1.Close()
 
-                    If bool1 = False Then
+                    If trouve = False Then
 
                         streamWriter1 = New System.IO.StreamWriter(AppPath & "appl.tmp")
                         streamReader1 = New System.IO.StreamReader(AppPath & "parc.dat")
@@ -603,7 +603,7 @@ Public Class Parcoursfrm
                         ' The count is copied here and lowered in the copy back only when a
                         ' record matched. Add and edit refuse duplicate names, so at most one does.
                         streamWriter1.WriteLine(nbParcours)
-                        bool1 = False
+                        trouve = False
 
 
                         For cpt = 1 To nbParcours
@@ -616,7 +616,7 @@ Public Class Parcoursfrm
                             Else
                                 'recupere l'Id du fichier
                                 idPar = CInt(tabData2(0))
-                                bool1 = True
+                                trouve = True
                             End If
                         Next cpt
                         streamReader1.Close()
@@ -629,7 +629,7 @@ Public Class Parcoursfrm
                         ' The copy back uses the count written to the temporary file, less the
                         ' record removed, so it copies exactly the surviving records.
                         nbParcours = CInt(str1)
-                        If bool1 Then nbParcours = nbParcours - 1
+                        If trouve Then nbParcours = nbParcours - 1
 
                         File.Delete(AppPath & "parc.dat")
                         streamWriter1 = File.CreateText(AppPath & "parc.dat")

@@ -88,10 +88,10 @@ Public Class Encodingfrm
     ''' <summary>
     ''' Prefills both boxes; Load does not clear them, so this can run before the form is shown.
     ''' </summary>
-    Public Sub ModifValue(ByVal str1 As String, ByVal str2 As String, ByVal bool1 As Boolean)
-        TextBox1.Text = str1
-        TextBox2.Text = str2
-        boolModif = bool1
+    Public Sub ModifValue(ByVal nom As String, ByVal distance As String, ByVal modif As Boolean)
+        TextBox1.Text = nom
+        TextBox2.Text = distance
+        boolModif = modif
     End Sub
 
     Private Sub PictureBox7_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox7.Click
